@@ -28,9 +28,13 @@ Partial Public Class Form1
             My.Settings.Save()
         End If
         Call ChangeFontSize()
+        ' The saved speed is applied through the scroll bar, as if the user had set it.
+        HScrollBar1.Value = My.Settings.Rychlost * 100
+        HScrollBar1_Scroll(HScrollBar1, Nothing)
         ' This must be set before the saved media is loaded, so MediaChange pauses the restored
         ' file instead of letting it play.
         FreshlyLoaded = True
+        Call AutoLoad()
         Call SetFormElementsSizes()
         Call NacistUlozenaData()
         Call TimeCount()
@@ -263,11 +267,13 @@ Partial Public Class Form1
         ' at 200 characters and the stored licence is cleared and saved.
         If My.Settings.ReqLicense = My.Settings.License Then
             My.Settings.ValidLicense = True
+            ValidLicense = True
             Label15.Visible = False
             LICENCEToolStripMenuItem.Enabled = False
             Text1.MaxLength = 2147483647
         Else
             My.Settings.ValidLicense = False
+            ValidLicense = False
             Label15.Visible = True
             LICENCEToolStripMenuItem.Enabled = True
             Text1.MaxLength = 200

@@ -229,7 +229,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click
+    Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click, ZapsatZprávuToolStripMenuItem.Click
         ' The flag is lowered before the write starts.
         My.Settings.RelFinished = False
         ZapsatZpravu()
