@@ -386,6 +386,10 @@ Partial Public Class Form1
         My.Settings.RelPrefix = ""
         My.Settings.MediaOffset = 0
 
+        ' The text and title go too, or closing the window would save them again (AutoSave).
+        Text1.Text = ""
+        TextBox1.Text = ""
+
         ' Settings are saved before backup.txt is deleted, so a failing delete does not undo the
         ' clearing. Path itself is kept, because it locates the backup.
         My.Settings.Save()
