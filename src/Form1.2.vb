@@ -229,7 +229,7 @@ Partial Public Class Form1
 
             Do Until EOF(3) = True
                 line = LineInput(3)
-                Text1.Text = Text1.Text & line & vbCrLf
+                Text1.Text = Text1.Text & line & vbLf
             Loop
 
             FileClose(3)
@@ -249,7 +249,7 @@ Partial Public Class Form1
         End Try
 
         If Len(Text1.Text) > 2 Then
-            ' Each line read gets a CRLF appended, so the text ends with a break after the last
+            ' Each line read gets a line feed appended, so the text ends with a break after the last
             ' line; this drops its last character. Texts of two characters or fewer are left as
             ' read.
             Text1.Text = Mid(Text1.Text, 1, Len(Text1.Text) - 1)

@@ -58,7 +58,7 @@ Public Class StartTests
                    Assert.True(main.Visible)
                    Assert.False(Forms.frmStart.Visible)
                    Ui.Wait(100)
-                   Assert.Equal("První řádek." & vbLf & "Druhý řádek.", main.Text1.Text.Replace(vbCr, ""))
+                   Assert.Equal("První řádek." & vbLf & "Druhý řádek.", main.Text1.Text)
                    Assert.Equal("Titulek", main.TextBox1.Text)
                    Assert.Equal("Eva Nová", main.Button6.Text)
                    Assert.Equal(wav, main.AxWindowsMediaPlayer1.URL)
