@@ -32,12 +32,14 @@ Public Class PlayerTests
                    Assert.Equal("150%", main.GroupBox2.Text)
                    Assert.Equal(1.5, Settings.Rychlost)
 
+                   Dim played = Stopwatch.StartNew()
                    player.Controls.OfType(Of Button)().Single().PerformClick()
                    Assert.True(main.Timer1.Enabled)
                    Ui.Wait(600)
                    player.Controls.OfType(Of Button)().Single().PerformClick()
+                   played.Stop()
                    Assert.False(main.Timer1.Enabled)
-                   Assert.InRange(player.Ctlcontrols.currentPosition, 0.8, 1.3)
+                   Assert.InRange(player.Ctlcontrols.currentPosition, 0.9, 1.5 * played.Elapsed.TotalSeconds)
                    Assert.Equal(player.Ctlcontrols.currentPosition, Settings.PoziceSouboru)
 
                    player.Ctlcontrols.currentPosition = 30
