@@ -9,7 +9,7 @@ Public Class frmFileName
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' An empty box keeps the stored name, so the name cannot be cleared here.
-        If TextBox1.Text <> "" AndAlso TextBox1.Text <> My.Settings.NazevSouboru Then
+        If TextBox1.Text <> "" Then
             My.Settings.NazevSouboru = TextBox1.Text
             My.Settings.Save()
         End If

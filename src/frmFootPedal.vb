@@ -4,9 +4,7 @@ Public Class frmFootPedal
         ' Form1.COMPortList fills the list before showing the form; when the form is opened from
         ' the menu instead, the list is still empty, so it is filled here and the saved port shown.
         If ComboBox1.Items.Count = 0 Then
-            For Each Port As String In IO.Ports.SerialPort.GetPortNames()
-                ComboBox1.Items.Add(Port)
-            Next
+            Form1.COMPortList()
             If My.Settings.COMPort <> "" Then
                 ComboBox1.Text = My.Settings.COMPort
             End If
