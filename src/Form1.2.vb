@@ -116,7 +116,7 @@ Partial Public Class Form1
                 ' Each pass moves Pop by 0.05 s, but the player gets the truncated whole second,
                 ' so from 10.0 it takes 20 passes to reach 11. The loop runs until CD is held
                 ' again, and DoEvents keeps the form responsive meanwhile.
-                If Pop <= Int(AxWindowsMediaPlayer1.currentMedia.duration - AxWindowsMediaPlayer1.Ctlcontrols.currentPosition) Then
+                If Pop <= Int(AxWindowsMediaPlayer1.currentMedia.duration) Then
                     Pop = Pop + 0.05
                     Dd = Int(Pop)
                     AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = Dd

@@ -146,9 +146,8 @@ Partial Public Class Form1
             frmFootPedal.ComboBox1.Items.Add(Port)
         Next
 
-        ' The first port is preselected only when more than one port exists. With exactly one, the
-        ' combo text is left unchanged.
-        If Ports.Count > 1 Then
+        ' The first port is preselected whenever one exists.
+        If Ports.Count > 0 Then
             frmFootPedal.ComboBox1.Text = frmFootPedal.ComboBox1.Items(0)
         End If
 

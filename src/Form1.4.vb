@@ -232,6 +232,8 @@ Partial Public Class Form1
     Private Sub Button17_Click(sender As Object, e As EventArgs) Handles Button17.Click, ZapsatZprávuToolStripMenuItem.Click
         ' The flag is lowered before the write starts.
         My.Settings.RelFinished = False
+        ' A menu click takes no focus, so the title in the box is saved as leaving the box saves it.
+        TextBox1_LostFocus(TextBox1, EventArgs.Empty)
         ZapsatZpravu()
     End Sub
 

@@ -136,10 +136,9 @@ Partial Public Class Form1
         If Text1.SelectionStart <> Len(Text1.Text) And Text1.SelectionStart <> 0 Then
             'Procentualni vyjadreni pozice v textu
             Dim porovnaniLen As Integer = Len(Text1.Text)
-            ' Mid starting at SelectionStart includes the character just before the caret.
-            ' Example: length 200, caret 50 gives a tail of 151, 1 - 151/200 = 0.245, shown as
-            ' 24%. Int truncates.
-            Dim porovnaniLen2 As Integer = Len(Mid(Text1.Text, Text1.SelectionStart))
+            ' Mid is 1-based, so the tail starts at SelectionStart + 1. Example: length 200, caret
+            ' 50 gives a tail of 150, 1 - 150/200 = 0.25, shown as 25%. Int truncates.
+            Dim porovnaniLen2 As Integer = Len(Mid(Text1.Text, Text1.SelectionStart + 1))
             Label4.Text = "Pozice kurzoru se nachází ve " & Int(((1 - (porovnaniLen2 / porovnaniLen)) * 100)) & "% textu"
             Label4.Visible = True
         Else
@@ -243,6 +242,9 @@ Partial Public Class Form1
         My.Settings.varYY = ""
         My.Settings.varYYYY = ""
         My.Settings.ValidLicense = False
+        ' The text and title go too, or closing the window would save them again (AutoSave).
+        Text1.Text = ""
+        TextBox1.Text = ""
 
         ' None of the resets above persist until this Save.
         My.Settings.Save()

@@ -38,8 +38,7 @@ Public Class frmConfig
         For i = 0 To DataGridView1.Rows.Count - 1
             If (DataGridView1.Rows(i).Cells(0).Value = Nothing Or DataGridView1.Rows(i).Cells(3).Value = Nothing Or DataGridView1.Rows(i).Cells(2).Value = Nothing Or DataGridView1.Rows(i).Cells(4).Value = Nothing Or DataGridView1.Rows(i).Cells(1).Value = Nothing) Then
                 NeuplnaData = True
-                ' The row number is zero-based.
-                k = k & "Chybějící data na řádku " & i & vbCrLf
+                k = k & "Chybějící data na řádku " & i + 1 & vbCrLf
             End If
         Next
     End Sub

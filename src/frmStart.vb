@@ -140,6 +140,7 @@ Public Class frmStart
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         frmConfig.Text = SouborRelaci()
         frmConfig.DataGridView1.Rows.Clear()
+        frmConfig.DataGridView1.AllowUserToAddRows = True
         ' Grid columns: name, air time, source, source abbreviation, session abbreviation.
         For i = 0 To frmValues.lstNazevRelace.Items.Count - 1
             frmConfig.DataGridView1.Rows.Add(frmValues.lstNazevRelace.Items(i), frmValues.lstCasVysilani.Items(i), frmValues.lstZdroje.Items(i), frmValues.lstZkratkaZdroje.Items(i), frmValues.lstZkratkaRelace.Items(i))
@@ -172,6 +173,8 @@ Public Class frmStart
 
         Call TemporaryData()
         System.IO.Directory.CreateDirectory(My.Settings.Path & "\" & My.Settings.DateDir)
+        'Potvrzená relace je rozpracovaná, další spuštění v ní pokračuje
+        My.Settings.RelFinished = False
         My.Settings.Save()
 
         Call OtevritForm1()

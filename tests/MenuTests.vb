@@ -10,7 +10,8 @@ Public Class MenuTests
                End Sub, MsgBoxResult.No)
         Dim shown = Ui.Run(Sub()
                                Restart()
-                               Dim main = StartSession()
+                               Forms.frmStart.Show()
+                               Dim main = Forms.Form1
                                main.Text1.Text = "Rozepsaný text"
                                main.KonecToolStripMenuItem1.PerformClick()
                                Assert.False(main.Visible)
@@ -20,7 +21,8 @@ Public Class MenuTests
         Assert.Equal("Opravdu chcete skončit?", shown(0))
         Ui.Run(Sub()
                    Restart()
-                   Dim main = StartSession()
+                   Forms.frmStart.Show()
+                   Dim main = Forms.Form1
                    main.Button19.PerformClick()
                    Assert.False(main.Visible)
                    Assert.Equal("", Settings.RelNazev)
@@ -36,7 +38,10 @@ Public Class MenuTests
                                main.SMAZATToolStripMenuItem.PerformClick()
                                Assert.Equal(Folder, Settings.Path)
                                File.WriteAllText(header, "<Table />")
+                               main.Text1.Text = "Text"
+                               main.TextBox1.Text = "Titulek"
                                main.SMAZATToolStripMenuItem.PerformClick()
+                               Assert.Equal("", Settings.Nazev)
                                Assert.Equal("", Settings.Path)
                                Assert.Equal("", Settings.RelNazev)
                                Assert.Equal("", Settings.ReqLicense)

@@ -59,7 +59,9 @@ Public Class PlayerTests
                                main.PedalToolStripMenuItem.PerformClick()
                                Dim pedal = Forms.frmFootPedal
                                Assert.True(pedal.Visible)
-                               Assert.Equal(IO.Ports.SerialPort.GetPortNames(), pedal.ComboBox1.Items.Cast(Of String)())
+                               Dim ports = IO.Ports.SerialPort.GetPortNames()
+                               Assert.Equal(ports, pedal.ComboBox1.Items.Cast(Of String)())
+                               Assert.Equal(If(ports.FirstOrDefault(), ""), pedal.ComboBox1.Text)
                                pedal.ComboBox1.Text = "/dev/relace-zadny-port"
                                pedal.Button1.PerformClick()
                                Assert.Equal("/dev/relace-zadny-port", Settings.COMPort)

@@ -40,8 +40,8 @@ Public Class ReportTests
                    Ui.Raise(main.TextBox1, "OnLostFocus", EventArgs.Empty)
                    main.Text1.Text = "První řádek." & vbLf & "Druhý řádek."
                    main.Button17.PerformClick()
-                   Assert.Equal({"Zdroj: ČT24", "Datum: " & Settings.Datum, "Zpráva: Titulek", "Moderátoři: Eva", "Hosté: Petr; Jana", "Redaktoři: Jan", "Pořadí: 0", "První řádek.", "Druhý řádek.", "Konec"}, File.ReadAllLines(Report()))
-                   Assert.Equal(1, Settings.Poradi)
+                   Assert.Equal({"Zdroj: ČT24", "Datum: " & Settings.Datum, "Zpráva: Titulek", "Moderátoři: Eva", "Hosté: Petr; Jana", "Redaktoři: Jan", "Pořadí: 1", "První řádek.", "Druhý řádek.", "Konec"}, File.ReadAllLines(Report()))
+                   Assert.Equal(2, Settings.Poradi)
                    Assert.Equal("", main.Text1.Text)
                    Assert.Equal("", main.TextBox1.Text)
                    Assert.Equal("", main.Button3.Text)
@@ -58,13 +58,13 @@ Public Class ReportTests
                                main.Text1.Text = "Text zprávy"
                                main.ZapsatZprávuToolStripMenuItem.PerformClick()
                                main.TextBox1.Text = "Titulek"
-                               Ui.Raise(main.TextBox1, "OnLostFocus", EventArgs.Empty)
                                main.Text1.Text = ""
                                main.ZapsatZprávuToolStripMenuItem.PerformClick()
                                Assert.False(File.Exists(Report()))
+                               main.TextBox1.Text = "Jiný titulek"
                                main.Text1.Text = "Text zprávy"
                                main.ZapsatZprávuToolStripMenuItem.PerformClick()
-                               Assert.Equal({"Titulek", "Text zprávy"}, File.ReadAllLines(Report()))
+                               Assert.Equal({"Jiný titulek", "Text zprávy"}, File.ReadAllLines(Report()))
                            End Sub, MsgBoxResult.Ok, MsgBoxResult.Ok)
         Assert.Equal({"Nemohu zapsat zprávu, není vyplněn název", "Nemohu zapsat zprávu, protože neobsahuje žádný text"}, shown)
     End Sub

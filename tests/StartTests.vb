@@ -38,6 +38,7 @@ Public Class StartTests
         Dim wav = Recording(120)
         Ui.Run(Sub()
                    Dim main = StartSession()
+                   Assert.False(Settings.RelFinished)
                    main.Button2.PerformClick()
                    Forms.frmSpeakers.TextBox6.Text = "Eva Nová"
                    Forms.frmSpeakers.Button2.PerformClick()
@@ -97,8 +98,11 @@ Public Class StartTests
                                Forms.frmStart.Button3.PerformClick()
                                Forms.frmConfig.DataGridView1.Rows.Add("Sport", "19:00:00", Nothing, "CTS", "SPO")
                                Forms.frmConfig.Button1.PerformClick()
+                               Forms.frmConfig.Button2.PerformClick()
+                               Forms.frmStart.Button3.PerformClick()
+                               Assert.True(Forms.frmConfig.DataGridView1.AllowUserToAddRows)
                            End Sub, MsgBoxResult.Ok)
-        Assert.Equal({"Nelze uložit konfiguraci" & vbCrLf & "Chybějící data na řádku 1" & vbCrLf}, shown)
+        Assert.Equal({"Nelze uložit konfiguraci" & vbCrLf & "Chybějící data na řádku 2" & vbCrLf}, shown)
         Assert.Equal(5, File.ReadAllLines(list).Length)
     End Sub
 

@@ -126,7 +126,7 @@ Public Class TranscriptTests
                    main.Text1.SelectionStart = 50
                    main.Text1.SelectedText = "b"
                    Assert.True(main.Label4.Visible)
-                   Assert.Matches("^Pozice kurzoru se nachází ve 4\d% textu$", main.Label4.Text)
+                   Assert.Equal("Pozice kurzoru se nachází ve 50% textu", main.Label4.Text)
                    main.Text1.SelectionStart = main.Text1.TextLength
                    main.Text1.SelectedText = "c"
                    Assert.False(main.Label4.Visible)
@@ -145,7 +145,8 @@ Public Class TranscriptTests
                    Assert.Equal(7, main.Text1.Font.Size)
                    Assert.Equal(7, Settings.FontSize)
                    Restart()
-                   Assert.Equal(7, StartSession().Text1.Font.Size)
+                   Forms.frmStart.Show()
+                   Assert.Equal(7, Forms.Form1.Text1.Font.Size)
                End Sub)
     End Sub
 End Class
