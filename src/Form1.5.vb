@@ -276,7 +276,7 @@ Partial Public Class Form1
 
         'Zamezeni zadani noveho radku v DataGrid - jen prochazime a neni nutne zadavat noveho clena. Mohlo by to znepokojovat uzivatele
         ' The header is read from header.xml here when the header dialog has not been opened yet.
-        If frmHeader.DataGridView1.DataSource Is Nothing Then frmHeader.Start()
+        If Not frmHeader.DataGridView1.Columns.Contains("text_in_header") Then frmHeader.Start()
         frmHeader.DataGridView1.AllowUserToAddRows = False
 
         Dim radek As Integer 'pocitadlo radku

@@ -70,7 +70,7 @@ Public Class frmHeader
         Me.Start()
     End Sub
     Sub Start()
-        Dim ds As New DataSet
+        ds = New DataSet
         XMLFilePath = Application.StartupPath + "\header.xml"
 
         'create new XML table if not exists
@@ -102,11 +102,14 @@ Public Class frmHeader
         "[EMPTY_LINE] - vloží prázdnou řádku"
 
 
-        'bind dataset to datagridview
-        Me.DataGridView1.DataSource = ds.Tables(0)
-
         'format datagridview
         If Not Me.FormatDgvMstUser(Me.DataGridView1) Then End
+
+        ' The rows are copied into the grid rather than bound to it: under Mono a bound grid loses
+        ' the rows typed in its new-row line. Uložit copies them back.
+        For Each radek As DataRow In ds.Tables(0).Rows
+            Me.DataGridView1.Rows.Add(Nothing, radek("text_in_header"))
+        Next
 
         'allow user to add rows
         Me.DataGridView1.AllowUserToAddRows = True
@@ -119,8 +122,13 @@ Public Class frmHeader
         ' written.
         Me.DataGridView1.EndEdit()
 
-        ' This works only while the grid is bound to the DataTable set in Start.
-        objDt = Me.DataGridView1.DataSource
+        ' The grid's rows replace the table's; text_in_header is the table's first column, as
+        ' CreateEmptyTable writes it.
+        objDt = ds.Tables(0)
+        objDt.Rows.Clear()
+        For Each radek As DataGridViewRow In Me.DataGridView1.Rows
+            If Not radek.IsNewRow Then objDt.Rows.Add(radek.Cells("text_in_header").Value)
+        Next
         Try
             ' Overwrites header.xml with the current rows.
             objDt.WriteXml(XMLFilePath)

@@ -20,14 +20,24 @@ Public Class ReportTests
                                main.HlavickuToolStripMenuItem.PerformClick()
                                Dim dialog = Forms.frmHeader
                                Assert.True(dialog.Visible)
-                               Dim table = CType(dialog.DataGridView1.DataSource, DataTable)
-                               table.Rows(0)("text_in_header") = "Zdroj: [SOURCE]"
-                               table.Rows.Add("[TEXT]")
+                               Dim grid = dialog.DataGridView1
+                               Assert.Equal({"Text v hlavičce"}, grid.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.HeaderText))
+                               ' Typed as a user types: into the blank row, then into the new-row line.
+                               For Each line In {"Zdroj: [SOURCE]", "Zpráva: [NEWS_NAME]", "[TEXT]"}
+                                   grid.CurrentCell = grid(1, If(line.StartsWith("Zdroj"), 0, grid.NewRowIndex))
+                                   grid.BeginEdit(True)
+                                   grid.EditingControl.Text = line
+                                   grid.EndEdit()
+                               Next
                                dialog.Button3.PerformClick()
+                               main.TextBox1.Text = "Titulek"
+                               main.Text1.Text = "Text"
+                               main.Button17.PerformClick()
+                               Assert.Equal({"Zdroj: ČT24", "Zpráva: Titulek", "Text"}, File.ReadAllLines(Path.Combine(Folder, Settings.DateDir, Settings.NazevSouboru)))
                            End Sub, MsgBoxResult.Ok)
         Assert.Equal({"Data has been saved."}, shown)
         Dim saved = XDocument.Load(Path.Combine(Windows.Forms.Application.StartupPath, "header.xml"))
-        Assert.Equal({"Zdroj: [SOURCE]", "[TEXT]"}, saved.Descendants("text_in_header").Select(Function(e) e.Value))
+        Assert.Equal({"Zdroj: [SOURCE]", "Zpráva: [NEWS_NAME]", "[TEXT]"}, saved.Descendants("row").Select(Function(e) e.Element("text_in_header").Value))
     End Sub
 
     <Fact>
