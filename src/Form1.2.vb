@@ -30,7 +30,7 @@ Partial Public Class Form1
         Call ChangeFontSize()
         ' The saved speed is applied through the scroll bar, as if the user had set it.
         HScrollBar1.Value = My.Settings.Rychlost * 100
-        HScrollBar1_Scroll(HScrollBar1, Nothing)
+        HScrollBar1_Scroll(HScrollBar1, New ScrollEventArgs(ScrollEventType.EndScroll, HScrollBar1.Value))
         ' This must be set before the saved media is loaded, so MediaChange pauses the restored
         ' file instead of letting it play.
         FreshlyLoaded = True
@@ -69,6 +69,11 @@ Partial Public Class Form1
     ''' is reset.
     ''' </summary>
     Private Sub SerialPort1_PinChanged(sender As Object, e As IO.Ports.SerialPinChangedEventArgs) Handles SerialPort1.PinChanged
+        ' The port raises this on a worker thread; the controls and the player are used on the form's own.
+        If InvokeRequired Then
+            BeginInvoke(New IO.Ports.SerialPinChangedEventHandler(AddressOf SerialPort1_PinChanged), sender, e)
+            Return
+        End If
         If e.EventType = IO.Ports.SerialPinChange.Break Then
             MsgBox("Chyba")
         End If
@@ -166,9 +171,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar1.Scroll
-        ' The scroll value is cut to tenths of the normal rate; for example 157 gives Int(15.7) =
-        ' 15, then 1.5, shown as 150%.
-        Dim value As Object = Int(HScrollBar1.Value / 10) / 10
+        ' The new scroll value (Value itself changes only after this event) is cut to tenths of the
+        ' normal rate; for example 157 gives Int(15.7) = 15, then 1.5, shown as 150%.
+        Dim value As Object = Int(e.NewValue / 10) / 10
         AxWindowsMediaPlayer1.settings.rate = value
         GroupBox2.Text = value * 100 & "%"
         My.Settings.Rychlost = AxWindowsMediaPlayer1.settings.rate

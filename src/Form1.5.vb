@@ -79,9 +79,9 @@ Partial Public Class Form1
             Dim konecTrimed As String = Trim(konec)
 
             Dim konecTrim As String
-            If Upper = True Then
-                ' With Upper the first non-space character after the caret is capitalised,
-                ' starting a new sentence.
+            If Upper = True And konecTrimed <> "" Then
+                ' With Upper the first non-space character after the caret, if any, is
+                ' capitalised, starting a new sentence.
                 konecTrim = konecTrimed.Substring(0, 1).ToUpper() & konecTrimed.Substring(1, konecTrimed.Length - 1)
             Else
                 konecTrim = konecTrimed
@@ -159,7 +159,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
-        My.Settings.FontSize = My.Settings.FontSize - 1
+        ' The size stays at 1 point or more: a font takes no size of 0.
+        If My.Settings.FontSize > 1 Then My.Settings.FontSize = My.Settings.FontSize - 1
         My.Settings.Save()
         ChangeFontSize()
         Text1.Focus()

@@ -99,6 +99,10 @@ Public Class TranscriptTests
                    main.Text1.SelectionStart = 17
                    Ui.Raise(main.Text1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.Enter))
                    Assert.Equal("konec věty. Další Slovo", main.Text1.Text)
+                   main.Text1.Text = "konec   "
+                   main.Text1.SelectionStart = 5
+                   Ui.Raise(main.Text1, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.OemPeriod))
+                   Assert.Equal("konec. ", main.Text1.Text)
                End Sub)
     End Sub
 
@@ -140,13 +144,15 @@ Public Class TranscriptTests
                    Assert.Equal(8, main.Text1.Font.Size)
                    main.Button14.PerformClick()
                    Assert.Equal(9, main.Text1.Font.Size)
-                   main.Button15.PerformClick()
-                   main.Button15.PerformClick()
-                   Assert.Equal(7, main.Text1.Font.Size)
-                   Assert.Equal(7, Settings.FontSize)
+                   ' The ninth click, at 1 point, leaves the size as it is.
+                   For i = 1 To 9
+                       main.Button15.PerformClick()
+                   Next
+                   Assert.Equal(1, main.Text1.Font.Size)
+                   Assert.Equal(1, Settings.FontSize)
                    Restart()
                    Forms.frmStart.Show()
-                   Assert.Equal(7, Forms.Form1.Text1.Font.Size)
+                   Assert.Equal(1, Forms.Form1.Text1.Font.Size)
                End Sub)
     End Sub
 End Class
