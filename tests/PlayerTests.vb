@@ -26,7 +26,7 @@ Public Class PlayerTests
                    ' The first media after the start is paused instead of played.
                    Assert.Equal(WMPPlayState.wmppsPaused, player.playState)
 
-                   main.HScrollBar1.Value = 157
+                   ' As in WinForms, the event comes before Value changes.
                    Ui.Raise(main.HScrollBar1, "OnScroll", New ScrollEventArgs(ScrollEventType.ThumbPosition, 157))
                    Assert.Equal(1.5, player.settings.rate)
                    Assert.Equal("150%", main.GroupBox2.Text)
