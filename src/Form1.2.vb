@@ -116,15 +116,15 @@ Partial Public Class Form1
 
     Public Sub FF()
         Try
-            Pop = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
+            PozicePrevijeni = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
             While Not SerialPort1.CDHolding
-                ' Each pass moves Pop by 0.05 s, but the player gets the truncated whole second,
-                ' so from 10.0 it takes 20 passes to reach 11. The loop runs until CD is held
+                ' Each pass moves PozicePrevijeni by 0.05 s, but the player gets the truncated whole
+                ' second, so from 10.0 it takes 20 passes to reach 11. The loop runs until CD is held
                 ' again, and DoEvents keeps the form responsive meanwhile.
-                If Pop <= Int(AxWindowsMediaPlayer1.currentMedia.duration) Then
-                    Pop = Pop + 0.05
-                    Dd = Int(Pop)
-                    AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = Dd
+                If PozicePrevijeni <= Int(AxWindowsMediaPlayer1.currentMedia.duration) Then
+                    PozicePrevijeni = PozicePrevijeni + 0.05
+                    SekundaPrevijeni = Int(PozicePrevijeni)
+                    AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = SekundaPrevijeni
                     Call TimeCount()
                     Application.DoEvents()
                 Else
@@ -148,12 +148,12 @@ Partial Public Class Form1
 
     Public Sub REW()
         Try
-            Pop = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
+            PozicePrevijeni = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
             While Not SerialPort1.CtsHolding
                 If Rozsah >= 0 Then
-                    Pop = Pop - 0.05
-                    Dd = Int(Pop)
-                    AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = Dd
+                    PozicePrevijeni = PozicePrevijeni - 0.05
+                    SekundaPrevijeni = Int(PozicePrevijeni)
+                    AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = SekundaPrevijeni
                     Call TimeCount()
                     Application.DoEvents()
                 Else
@@ -173,7 +173,7 @@ Partial Public Class Form1
     Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar1.Scroll
         ' The new scroll value (Value itself changes only after this event) is cut to tenths of the
         ' normal rate; for example 157 gives Int(15.7) = 15, then 1.5, shown as 150%.
-        Dim value As Object = Int(e.NewValue / 10) / 10
+        Dim value As Double = Int(e.NewValue / 10) / 10
         AxWindowsMediaPlayer1.settings.rate = value
         GroupBox2.Text = value * 100 & "%"
         My.Settings.Rychlost = AxWindowsMediaPlayer1.settings.rate
@@ -183,7 +183,7 @@ Partial Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' Resets to 100, which gives rate 1.0 and 100%.
         HScrollBar1.Value = 100
-        Dim value As Object = Int(HScrollBar1.Value / 10) / 10
+        Dim value As Double = Int(HScrollBar1.Value / 10) / 10
         AxWindowsMediaPlayer1.settings.rate = value
         GroupBox2.Text = value * 100 & "%"
         My.Settings.Rychlost = AxWindowsMediaPlayer1.settings.rate

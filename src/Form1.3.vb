@@ -176,9 +176,7 @@ Partial Public Class Form1
 
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Try
-                Dim strfilename As String
-                strfilename = (OpenFileDialog1.FileName)
-                If strfilename IsNot Nothing Then
+                If OpenFileDialog1.FileName IsNot Nothing Then
                     AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
                     ' The chosen file is saved to settings at once, so it persists even without a
                     ' normal exit.
@@ -193,36 +191,35 @@ Partial Public Class Form1
 
     End Sub
     Sub MediaControlsTest()
-        Dim alfa, delta, gamma As String
-        ' isAvailable is on IWMPControls3, hence the cast. The one variable is used for all three
-        ' checks.
-        Dim fastReverse = DirectCast(AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
+        Dim zpet, vpred, prehravani As String
+        ' isAvailable is on IWMPControls3, hence the cast.
+        Dim ovladani = DirectCast(AxWindowsMediaPlayer1.Ctlcontrols, IWMPControls3)
 
-        Dim B = False
+        Dim nedostupne = False
 
-        If fastReverse.isAvailable("fastReverse") = True Then
-            alfa = "je dostupné"
+        If ovladani.isAvailable("fastReverse") = True Then
+            zpet = "je dostupné"
         Else
-            alfa = "není dostupné"
-            B = True
+            zpet = "není dostupné"
+            nedostupne = True
         End If
-        If fastReverse.isAvailable("fastForward") = True Then
-            delta = "je dostupné"
+        If ovladani.isAvailable("fastForward") = True Then
+            vpred = "je dostupné"
         Else
-            delta = "není dostupné"
-            B = True
+            vpred = "není dostupné"
+            nedostupne = True
         End If
 
-        If fastReverse.isAvailable("Play") = True Then
-            gamma = "je dostupné"
+        If ovladani.isAvailable("Play") = True Then
+            prehravani = "je dostupné"
         Else
-            gamma = "není dostupné"
-            B = True
+            prehravani = "není dostupné"
+            nedostupne = True
         End If
 
         ' The message appears only when at least one control is unavailable.
-        If B = True Then
-            MsgBox("Výsledek na základě otevřeného média souboru:" & vbCrLf & "Převíjení zpět " & alfa & vbCrLf & "Převíjení vpřed " & delta & vbCrLf & "Přehrávání " & gamma)
+        If nedostupne = True Then
+            MsgBox("Výsledek na základě otevřeného média souboru:" & vbCrLf & "Převíjení zpět " & zpet & vbCrLf & "Převíjení vpřed " & vpred & vbCrLf & "Přehrávání " & prehravani)
         End If
     End Sub
 
@@ -407,8 +404,6 @@ Partial Public Class Form1
         If Answer = vbNo Then
         Else
 
-            Answer = 0
-
             ' Yes keeps the data through AutoSave. No wipes it. Both branches exit.
             Answer = MsgBox("Budete příště pokračovat v tomto přepisu," & vbCrLf & "respektive přejete si uchovat již zadaná data" & vbCrLf & "pro příští spuštění?", vbYesNo Or vbQuestion, "Dotaz")
 
@@ -481,11 +476,11 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Label updates may arrive from a thread other than the UI thread, so the call is marshalled
-    ''' through Invoke. AppendTextBoxDelegate must take (Label, String) to match this method.
+    ''' through Invoke. ChangeLabelTextDelegate must take (Label, String) to match this method.
     ''' </summary>
     Private Sub ChangeLabelText(ByVal LBL As Label, ByVal txt As String)
         If LBL.InvokeRequired Then
-            LBL.Invoke(New AppendTextBoxDelegate(AddressOf ChangeLabelText), LBL, txt)
+            LBL.Invoke(New ChangeLabelTextDelegate(AddressOf ChangeLabelText), LBL, txt)
         Else
             LBL.Text = txt
         End If

@@ -92,13 +92,13 @@ Partial Public Class Form1
     Sub ZapsatZpravu()
 
         If TextBox1.Text = "" Then
-            Dim message3 = MsgBox("Nemohu zapsat zprávu, není vyplněn název", MsgBoxStyle.Critical, "Relace")
+            MsgBox("Nemohu zapsat zprávu, není vyplněn název", MsgBoxStyle.Critical, "Relace")
             TextBox1.Focus()
             Exit Sub
         End If
 
         If Text1.Text = "" Then
-            Dim message4 = MsgBox("Nemohu zapsat zprávu, protože neobsahuje žádný text", MsgBoxStyle.Critical, "Relace")
+            MsgBox("Nemohu zapsat zprávu, protože neobsahuje žádný text", MsgBoxStyle.Critical, "Relace")
             Text1.Focus()
             Exit Sub
         End If

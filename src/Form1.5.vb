@@ -10,7 +10,7 @@ Partial Public Class Form1
             ' Mid is 1-based, so this reads the last character. If the text already ends with a
             ' line break, one CRLF is enough to leave a blank line before the guest. Otherwise two
             ' are added.
-            If Mid(Text1.Text, Len(Text1.Text), 1) = Chr(10) Then 'Pokud dosdud napsany text konci znakem nove radky, vloz nove hosta
+            If Mid(Text1.Text, Len(Text1.Text), 1) = vbLf Then 'Pokud dosdud napsany text konci znakem nove radky, vloz nove hosta
                 Text1.Text = Text1.Text & vbCrLf & My.Settings.PredHostem & My.Settings.Button12 & My.Settings.ZaHostem & vbCrLf
             Else
                 Text1.Text = Text1.Text & vbCrLf & vbCrLf & My.Settings.PredHostem & My.Settings.Button12 & My.Settings.ZaHostem & vbCrLf
@@ -29,7 +29,7 @@ Partial Public Class Form1
         If Len(Text1.Text) > 0 Then 'pokud uz nejaky text exituje
             ' Same rule as Button12: one CRLF after a trailing line feed, two otherwise, none on
             ' empty text.
-            If Mid(Text1.Text, Len(Text1.Text), 1) = Chr(10) Then 'Pokud dosdud napsany text konci znakem nove radky, vloz nove hosta
+            If Mid(Text1.Text, Len(Text1.Text), 1) = vbLf Then 'Pokud dosdud napsany text konci znakem nove radky, vloz nove hosta
                 Text1.Text = Text1.Text & vbCrLf & My.Settings.PredHostem & My.Settings.Button13 & My.Settings.ZaHostem & vbCrLf
             Else
                 Text1.Text = Text1.Text & vbCrLf & vbCrLf & My.Settings.PredHostem & My.Settings.Button13 & My.Settings.ZaHostem & vbCrLf
@@ -74,7 +74,7 @@ Partial Public Class Form1
             Dim konecLen = Len(konec)
             Dim textLen = Len(Text1.Text)
             ' The text before the caret, taken as the total length minus the tail length.
-            Dim sltext As String = Mid(Text1.Text, 1, textLen - konecLen)
+            Dim zacatek As String = Mid(Text1.Text, 1, textLen - konecLen)
 
             Dim konecTrimed As String = Trim(konec)
 
@@ -88,14 +88,14 @@ Partial Public Class Form1
             End If
 
             'Vypocet finalniho textu
-            Dim slTextTrim As String = Trim(sltext)
+            Dim zacatekTrim As String = Trim(zacatek)
             ' Example: "ahoj svete" with the caret after "ahoj", Text ". " and Upper gives "ahoj.
             ' Svete". Spaces at the join are replaced by the spaces inside Text.
-            Dim strMod = slTextTrim & Text & konecTrim
+            Dim strMod = zacatekTrim & Text & konecTrim
             Text1.Text = strMod
             ' The caret goes one character past the end of the trimmed head. In the example that
             ' is position 5, just after the ".".
-            Text1.SelectionStart = Len(Trim(sltext)) + 1
+            Text1.SelectionStart = Len(Trim(zacatek)) + 1
         End If
     End Sub
 
@@ -135,11 +135,11 @@ Partial Public Class Form1
         'Pokud kurzor neni na konci ani na zacatku textWindow - vypocet pozice v procentech
         If Text1.SelectionStart <> Len(Text1.Text) And Text1.SelectionStart <> 0 Then
             'Procentualni vyjadreni pozice v textu
-            Dim porovnaniLen As Integer = Len(Text1.Text)
+            Dim delkaTextu As Integer = Len(Text1.Text)
             ' Mid is 1-based, so the tail starts at SelectionStart + 1. Example: length 200, caret
             ' 50 gives a tail of 150, 1 - 150/200 = 0.25, shown as 25%. Int truncates.
-            Dim porovnaniLen2 As Integer = Len(Mid(Text1.Text, Text1.SelectionStart + 1))
-            Label4.Text = "Pozice kurzoru se nachází ve " & Int(((1 - (porovnaniLen2 / porovnaniLen)) * 100)) & "% textu"
+            Dim delkaZaKurzorem As Integer = Len(Mid(Text1.Text, Text1.SelectionStart + 1))
+            Label4.Text = "Pozice kurzoru se nachází ve " & Int(((1 - (delkaZaKurzorem / delkaTextu)) * 100)) & "% textu"
             Label4.Visible = True
         Else
             Label4.Visible = False
@@ -408,30 +408,29 @@ Partial Public Class Form1
     ''' returned in brackets. Otherwise the player position is used.
     ''' </summary>
     Public Function AbsolutniCas(AbsoluteCas As Boolean) As String
-        Dim newPosition As Double = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
+        Dim pozice As Double = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition
 
-        Dim rozsahStr As String
+        Dim casStr As String
 
         ' Create a TimeSpan from the seconds.
-        Dim time As TimeSpan = TimeSpan.FromSeconds(newPosition)
+        Dim time As TimeSpan = TimeSpan.FromSeconds(pozice)
 
-        'new vyjadreni casu
-        Dim rozsahStr2 As String
+        Dim poziceStr As String
         ' Example: 3725.9 s gives [01:02:05]. The fraction is cut off, and TimeSpan.Hours drops
         ' whole days for positions of 24 h or more.
-        rozsahStr2 = _
+        poziceStr = _
             time.Hours.ToString().PadLeft(2, "0"c) & ":" & time.Minutes.ToString().PadLeft(2, "0"c) & ":" & _
             time.Seconds.ToString().PadLeft(2, "0"c)
 
         If CasAbsolutni = True Then
-            rozsahStr = "[" & Label13.Text & "]"
+            casStr = "[" & Label13.Text & "]"
         Else
-            rozsahStr = "[" & rozsahStr2 & "]"
+            casStr = "[" & poziceStr & "]"
         End If
 
-        Return rozsahStr
+        Return casStr
     End Function
 
-    Private Delegate Sub AppendTextBoxDelegate(ByVal LBL As System.Windows.Forms.Label, ByVal txt As String)
+    Private Delegate Sub ChangeLabelTextDelegate(ByVal LBL As System.Windows.Forms.Label, ByVal txt As String)
 
 End Class

@@ -94,8 +94,8 @@ Partial Public Class Form1
     Dim AktualniCas As Double
     Dim PretVpred As Boolean = False 'Zda přetahuji AxWindowsMediaPlayer1 (synch MediaPos ondrag; Rozsah)
     Dim PretVzad As Boolean = False 'Zda přetahuji AxWindowsMediaPlayer1 (synch MediaPos ondrag; Rozsah)
-    Dim Pop As Double = 0
-    Dim Dd As Integer = 0
+    Dim PozicePrevijeni As Double = 0
+    Dim SekundaPrevijeni As Integer = 0
     Dim Stav As Boolean 'proměnná pro zachování synchniosity AxWMP1 a TextBoxu
 #End Region
 
