@@ -1,5 +1,5 @@
 Public Class frmConfig
-    Dim k As String = ""
+    Dim ChybejiciData As String = ""
     Dim NeuplnaData As Boolean = False
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         DataGridView1.Rows.Clear()
@@ -8,7 +8,7 @@ Public Class frmConfig
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         NeuplnaData = False
-        k = ""
+        ChybejiciData = ""
         ' Without the new-row placeholder, Rows.Count covers only real rows, so the blank last row
         ' is neither reported as missing nor written.
         DataGridView1.AllowUserToAddRows = False
@@ -18,7 +18,7 @@ Public Class frmConfig
             Me.Hide()
             Application.Restart()
         Else
-            MsgBox("Nelze uložit konfiguraci" & vbCrLf & k)
+            MsgBox("Nelze uložit konfiguraci" & vbCrLf & ChybejiciData)
         End If
     End Sub
     Sub ZapsatKonfiguraci()
@@ -38,7 +38,7 @@ Public Class frmConfig
         For i = 0 To DataGridView1.Rows.Count - 1
             If (DataGridView1.Rows(i).Cells(0).Value = Nothing Or DataGridView1.Rows(i).Cells(3).Value = Nothing Or DataGridView1.Rows(i).Cells(2).Value = Nothing Or DataGridView1.Rows(i).Cells(4).Value = Nothing Or DataGridView1.Rows(i).Cells(1).Value = Nothing) Then
                 NeuplnaData = True
-                k = k & "Chybějící data na řádku " & i + 1 & vbCrLf
+                ChybejiciData = ChybejiciData & "Chybějící data na řádku " & i + 1 & vbCrLf
             End If
         Next
     End Sub

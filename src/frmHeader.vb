@@ -1,6 +1,6 @@
 Public Class frmHeader
     Private XMLFilePath As String
-    Private Property ds As Object
+    Private Property ds As DataSet
     Private Function CreateEmptyTable(ByVal TableName As String, ByVal ParamArray ColumnNames() As String) As Boolean
 
         ' Start sets XMLFilePath before calling this, so the UTF-8 file is always header.xml
@@ -31,12 +31,12 @@ Public Class frmHeader
         End Try
         Return True
     End Function
-    Private Function FormatDgvMstUser(ByRef ObjDgv As DataGridView) As Boolean
+    Private Function FormatDgvHeader(ByRef ObjDgv As DataGridView) As Boolean
 
-        Dim Name As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn()
-        Dim Surname As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn()
+        Dim RowColumn As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn()
+        Dim TextColumn As DataGridViewTextBoxColumn = New DataGridViewTextBoxColumn()
 
-        With Name
+        With RowColumn
             .Name = "row"
             .HeaderText = "Řádek"
             .DataPropertyName = "row"
@@ -44,7 +44,7 @@ Public Class frmHeader
             .ReadOnly = False
         End With
 
-        With Surname
+        With TextColumn
             .Name = "text_in_header"
             .HeaderText = "Text v hlavičce"
             .DataPropertyName = "text_in_header"
@@ -54,7 +54,7 @@ Public Class frmHeader
 
         Try
             ObjDgv.Columns.Clear()
-            ObjDgv.Columns.AddRange(New DataGridViewColumn() {Name, Surname})
+            ObjDgv.Columns.AddRange(New DataGridViewColumn() {RowColumn, TextColumn})
             'hide empty header column at the behind
             'if empty is visible then saves empty line to 
             'database and error is raised.
@@ -103,7 +103,7 @@ Public Class frmHeader
 
 
         'format datagridview
-        If Not Me.FormatDgvMstUser(Me.DataGridView1) Then End
+        If Not Me.FormatDgvHeader(Me.DataGridView1) Then End
 
         ' The rows are copied into the grid rather than bound to it: under Mono a bound grid loses
         ' the rows typed in its new-row line. Uložit copies them back.
@@ -116,7 +116,7 @@ Public Class frmHeader
 
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Dim objDt As New DataTable
+        Dim objDt As DataTable
 
         ' Commits the cell still being edited so its value reaches the DataTable before it is
         ' written.
