@@ -2,7 +2,7 @@ Public Class MenuTests
     Inherits SessionTest
 
     <Fact>
-    Sub J18_QuitKeepsOrWipesTheDataOrStays()
+    Sub QuitKeepsOrWipesTheDataOrStays()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    main.Button19.PerformClick()
@@ -31,7 +31,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub J20_FactoryResetNeedsTheCode()
+    Sub FactoryResetNeedsTheCode()
         Dim header = Path.Combine(Windows.Forms.Application.StartupPath, "header.xml")
         Dim shown = Ui.Run(Sub()
                                Dim main = StartSession()
@@ -54,7 +54,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub J22_OutputFileNameIsShownAndChanged()
+    Sub OutputFileNameIsShownAndChanged()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    Dim dialog = Forms.frmFileName
@@ -71,7 +71,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub J23_AboutShowsNameAndVersion()
+    Sub AboutShowsNameAndVersion()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    main.OProgramuToolStripMenuItem.PerformClick()
@@ -84,7 +84,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Sub J24_ResizingLaysTheWindowOutAgain()
+    Sub ResizingLaysTheWindowOutAgain()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    For Each size In {New Size(1300, 800), New Size(1600, 950)}

@@ -4,7 +4,7 @@ Public Class PlayerTests
     Inherits SessionTest
 
     <Fact>
-    Sub J04_RecordingIsOpenedFromTheMenu()
+    Sub RecordingIsOpenedFromTheMenu()
         Dim wav = Recording(60)
         Ui.Run(Sub()
                    Dim main = StartSession()
@@ -16,7 +16,7 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
-    Sub J05_PlayPauseSeekAndSpeed()
+    Sub PlayPauseSeekAndSpeed()
         Dim wav = Recording(60)
         Ui.Run(Sub()
                    Dim main = StartSession()
@@ -53,7 +53,7 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
-    Sub J06_PedalPortIsSavedAndAMissingDeviceReported()
+    Sub PedalPortIsSavedAndAMissingDeviceReported()
         Dim shown = Ui.Run(Sub()
                                Dim main = StartSession()
                                main.PedalToolStripMenuItem.PerformClick()
@@ -71,7 +71,7 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
-    Sub J13_SessionClockFollowsThePlayer()
+    Sub SessionClockFollowsThePlayer()
         Dim wav = Recording(600)
         Ui.Run(Sub()
                    Dim main = StartSession()
@@ -98,7 +98,7 @@ Public Class PlayerTests
     End Sub
 
     <Fact>
-    Sub J16_AutosaveKeepsTextAndTitle()
+    Sub AutosaveKeepsTextAndTitle()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    Assert.Equal(60000, main.Timer2.Interval)

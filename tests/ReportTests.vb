@@ -14,7 +14,7 @@ Public Class ReportTests
     End Function
 
     <Fact>
-    Sub J14_HeaderIsDefinedAndSaved()
+    Sub HeaderIsDefinedAndSaved()
         Dim shown = Ui.Run(Sub()
                                Dim main = StartSession()
                                main.HlavickuToolStripMenuItem.PerformClick()
@@ -41,7 +41,7 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Sub J15_ReportIsWrittenUnderTheHeader()
+    Sub ReportIsWrittenUnderTheHeader()
         WriteHeader("Zdroj: [SOURCE]", "Datum: [DATE]", "Zpráva: [NEWS_NAME]", "Moderátoři: [MODERATORS]", "Hosté: [GUESTS]", "Redaktoři: [EDITORS]", "Pořadí: [ORDER]", "[TEXT]", "Konec")
         Settings.Button3 = "Jan" : Settings.Button6 = "Eva" : Settings.Button4 = "Petr" : Settings.Button5 = "Jana"
         Ui.Run(Sub()
@@ -61,7 +61,7 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Sub J15_MenuWritesAReportOnlyWithTitleAndText()
+    Sub MenuWritesAReportOnlyWithTitleAndText()
         WriteHeader("[NEWS_NAME]", "[TEXT]")
         Dim shown = Ui.Run(Sub()
                                Dim main = StartSession()
@@ -92,7 +92,7 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Sub J17_LastReportIsWrittenAndTheSessionEnds()
+    Sub LastReportIsWrittenAndTheSessionEnds()
         WriteHeader("[TEXT]")
         Dim shown = Ui.Run(Sub()
                                Dim main = StartSession()

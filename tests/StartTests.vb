@@ -4,7 +4,7 @@ Public Class StartTests
     Inherits SessionTest
 
     <Fact>
-    Sub J01_NewSessionIsSetUpAndTheMainWindowOpens()
+    Sub NewSessionIsSetUpAndTheMainWindowOpens()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    Dim day = Date.Today
@@ -22,7 +22,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub J01_NoSessionChosenGivesAMessageAndOpensNothing()
+    Sub NoSessionChosenGivesAMessageAndOpensNothing()
         Dim shown = Ui.Run(Sub()
                                Forms.frmStart.Show()
                                Forms.frmStart.TextBox1.Text = Folder
@@ -34,7 +34,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub J02_UnfinishedSessionGoesOnWithItsData()
+    Sub UnfinishedSessionGoesOnWithItsData()
         Dim wav = Recording(120)
         Ui.Run(Sub()
                    Dim main = StartSession()
@@ -70,7 +70,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub J03_WeekdayListIsEditedInFrmConfig()
+    Sub WeekdayListIsEditedInFrmConfig()
         Ui.Run(Sub()
                    Dim list = Forms.frmStart.SouborRelaci()
                    File.WriteAllLines(list, {"Zprávy", "CT", "ČT24", "ZPR", "10:00:00"})
@@ -89,7 +89,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub J03_RowWithAnEmptyCellIsNotSaved()
+    Sub RowWithAnEmptyCellIsNotSaved()
         Dim list As String = Nothing
         Dim shown = Ui.Run(Sub()
                                list = Forms.frmStart.SouborRelaci()
@@ -107,7 +107,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub J19_NewSessionWipesTheSessionData()
+    Sub NewSessionWipesTheSessionData()
         Dim shown = Ui.Run(Sub()
                                Dim main = StartSession()
                                main.TextBox1.Text = "Titulek"
@@ -128,7 +128,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub J21_UnlicensedCopyIsADemoLimitedTo200Characters()
+    Sub UnlicensedCopyIsADemoLimitedTo200Characters()
         Dim shown = Ui.Run(Sub()
                                Dim main = StartSession()
                                Assert.NotEqual("", Settings.ReqLicense)

@@ -2,7 +2,7 @@ Public Class TranscriptTests
     Inherits SessionTest
 
     <Fact>
-    Sub J07_SpeakersAreNamedInTheDialog()
+    Sub SpeakersAreNamedInTheDialog()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    main.Button2.PerformClick()
@@ -31,7 +31,7 @@ Public Class TranscriptTests
     End Sub
 
     <Fact>
-    Sub J08_SpeakerLabelStandsOnItsOwnLine()
+    Sub SpeakerLabelStandsOnItsOwnLine()
         Settings.Button3 = "Jan" : Settings.PredRedaktorem = "R(" : Settings.ZaRedaktorem = "):"
         Settings.Button6 = "Eva" : Settings.PredModeratorem = "M(" : Settings.ZaModeratorem = "):"
         Settings.Button4 = "Petr" : Settings.PredHostem = "H(" : Settings.ZaHostem = "):"
@@ -69,7 +69,7 @@ Public Class TranscriptTests
     End Sub
 
     <Fact>
-    Sub J09_NoteOrTimeIsSplicedAtTheCaret()
+    Sub NoteOrTimeIsSplicedAtTheCaret()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    main.Text1.Text = "Dobrý den"
@@ -88,7 +88,7 @@ Public Class TranscriptTests
     End Sub
 
     <Fact>
-    Sub J10_SentenceEndsWithCtrlPeriodOrCtrlEnter()
+    Sub SentenceEndsWithCtrlPeriodOrCtrlEnter()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    main.Text1.Text = "konec věty další slovo"
@@ -122,7 +122,7 @@ Public Class TranscriptTests
     End Sub
 
     <Fact>
-    Sub J11_CursorPositionIsShownInsideTheText()
+    Sub CursorPositionIsShownInsideTheText()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    main.Text1.Text = New String("a"c, 100)
@@ -138,7 +138,7 @@ Public Class TranscriptTests
     End Sub
 
     <Fact>
-    Sub J12_FontSizeIsChangedAndKept()
+    Sub FontSizeIsChangedAndKept()
         Ui.Run(Sub()
                    Dim main = StartSession()
                    Assert.Equal(8, main.Text1.Font.Size)
